@@ -1,0 +1,4 @@
+Partial Public Class ARptMain
+    Inherits DataDynamics.ActiveReports.ActiveReport3
+
+End Class
