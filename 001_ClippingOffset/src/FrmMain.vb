@@ -1023,7 +1023,7 @@ Public Class FrmMain
             Exit Sub
         End If
 
-        If CalcStart() = CalcResult.Success Then
+        If CalcStart() = CalcResult.Complete Then
             '帳票印刷
             Using fr As New FrmReport()
                 fr.ShowDialog(Me)

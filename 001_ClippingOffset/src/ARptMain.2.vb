@@ -1,4 +1,0 @@
-Partial Public Class ARptMain
-    Inherits DataDynamics.ActiveReports.ActiveReport3
-
-End Class
