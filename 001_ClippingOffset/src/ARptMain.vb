@@ -530,7 +530,7 @@ Partial Public Class ARptMain
         Me.Line6.Top = 6.2!
         Me.TextBox50.Left = 0.0!
         Me.TextBox50.Name = "TextBox50"
-        Me.TextBox50.Text = "6. 弛度・張力・クリッピングオフセット計算結果"
+        Me.TextBox50.Text = "6. 計算結果"
         Me.TextBox50.Top = 6.4!
         Me.sRptChidoTensionCalcResult.Left = 0.0!
         Me.sRptChidoTensionCalcResult.Name = "sRptChidoTensionCalcResult"
