@@ -367,9 +367,9 @@ Public Class FrmMain
 
         If ts.Equals(Me.tspTaniTrans) Then
             If tspTaniTrans.Text.Contains("SI単位系 [ kN ]") Then
-                rdoSi.Select()
+                rdoSi.PerformClick()
             ElseIf tspTaniTrans.Text.Contains("CGS単位系 [ kgf ]") Then
-                rdoCgs.Select()
+                rdoCgs.PerformClick()
             End If
         ElseIf ts.Equals(Me.tspTaniCalc) Then
             For Each frm As Form In Application.OpenForms
@@ -447,14 +447,14 @@ Public Class FrmMain
                 If Convert.ToBoolean(rdoSi.Tag) Then
                     Exit Sub
                 Else
-                    rdoCgs.Select()
+                    rdoCgs.PerformClick()
                     Exit Sub
                 End If
             ElseIf msg = "CGS単位系 [ kgf ]" Then
                 If Convert.ToBoolean(rdoCgs.Tag) Then
                     Exit Sub
                 Else
-                    rdoSi.Select()
+                    rdoSi.PerformClick()
                     Exit Sub
                 End If
             End If
