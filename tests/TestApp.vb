@@ -40,6 +40,7 @@ Public Module TestApp
     Public Function StartMain() As FrmMain
         ResetData()
         Dim licenceCheck As New gshsck.FrmHsck("tests")
+        cfgClippingOffset.Default.InputTani = False
         Cls.ClsDB.GetKinsenMasterDt()
         Cls.ClsDB.GetKinsenDt(Nothing)
         Cls.ClsDB.GetPowerLineDt()
@@ -54,7 +55,8 @@ Public Module TestApp
     End Function
 
     Public Sub Menu(ByVal main As Form, ByVal name As String)
-        CType(main, FrmMain).MainMenuStrip.Items.Find(name, True)(0).PerformClick()
+        Dim items As IEnumerable(Of ToolStripMenuItem) = Find(Of MenuStrip)(main, "msp").Items.OfType(Of ToolStripMenuItem)
+        items.SelectMany(Function(top) top.DropDownItems.OfType(Of ToolStripMenuItem)).First(Function(i) i.Name = name).PerformClick()
     End Sub
 
     ''' <summary>Fills the main form's input boxes by name, each left as a user leaves it.</summary>
@@ -105,7 +107,10 @@ Public Module TestApp
                     If dialog Is Nothing Then Return
                     known.Add(dialog)
                     seen.Add(TextOf(dialog))
-                    If seen.Count <= answers.Length Then answers(seen.Count - 1)(dialog) Else dialog.Close()
+                    ' Answered after the tick, so that the timer goes on ticking while the answer waits
+                    ' on a dialog of its own.
+                    Dim answer As Action(Of Form) = If(seen.Count <= answers.Length, answers(seen.Count - 1), Sub(f) f.Close())
+                    dialog.BeginInvoke(answer, dialog)
                 End Sub
             timer.Start()
             action()
