@@ -2,9 +2,9 @@
 -- Built into backup/KinsenSekou.mdb (an SQLite file) beside the program; gaishi 1 = tension tower, 0 = suspension tower.
 -- Each row after a line's first holds the span ending at that tower (NoToNo, S, H); the first tower has none.
 CREATE TABLE Master (LineName TEXT, ControlCode TEXT);
-CREATE TABLE KinsenSekou (No INTEGER, TettouNo TEXT, L1 REAL, L2 REAL, L3 REAL, L4 REAL, L5 REAL, L6 REAL, L7 REAL,
-  e REAL, B1 REAL, B2 REAL, B3 REAL, gaishi INTEGER, Shita1 REAL, Shita2 REAL, curve TEXT, I1 REAL, I2 REAL,
-  NoToNo TEXT, S REAL, H TEXT, ControlCode TEXT);
+CREATE TABLE KinsenSekou (No INTEGER, TettouNo TEXT, L1 DOUBLE, L2 DOUBLE, L3 DOUBLE, L4 DOUBLE, L5 DOUBLE, L6 DOUBLE, L7 DOUBLE,
+  e DOUBLE, B1 DOUBLE, B2 DOUBLE, B3 DOUBLE, gaishi INTEGER, Shita1 DOUBLE, Shita2 DOUBLE, curve TEXT, I1 DOUBLE, I2 DOUBLE,
+  NoToNo TEXT, S DOUBLE, H TEXT, ControlCode TEXT);
 INSERT INTO Master VALUES ('北幹線 No.1～No.6', 'LS001');
 INSERT INTO Master VALUES ('南支線 No.11～No.13', 'LS002');
 INSERT INTO Master VALUES ('東分岐線 No.21', 'LS003');
