@@ -258,8 +258,14 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub Settings_ExitAsksFirstAndKeepsTheWindowPosition()
+    Public Sub Settings_SaveNowAutoSave_ExitAsksFirstAndKeepsTheWindowPosition()
         Using main As FrmMain = StartMain()
+            cfgClippingOffset.Default.InputTani = True
+            Menu(main, "tspSaveSetting")
+            cfgClippingOffset.Default.InputTani = False
+            cfgClippingOffset.Default.Reload()
+            Assert.True(cfgClippingOffset.Default.InputTani)
+            cfgClippingOffset.Default.InputTani = False
             Menu(main, "tspAutoSaveSetting")
             Assert.False(ClippingOffset.My.MySettings.Default.AutoSave)
             Menu(main, "tspAutoSaveSetting")
