@@ -34,10 +34,6 @@ Namespace DataDynamics.ActiveReports
             End Get
         End Property
 
-        Public Sub Run()
-            Run(False)
-        End Sub
-
         ''' <summary>syncDocument is ignored: the whole run is finished when Run returns.</summary>
         Public Sub Run(syncDocument As Boolean)
             _document = New Global.DataDynamics.ActiveReports.Document.Document()

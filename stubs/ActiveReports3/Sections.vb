@@ -11,14 +11,12 @@ Namespace DataDynamics.ActiveReports
         Justify
     End Enum
 
-    ''' <summary>Base of the report controls. Left, Top, Width and Height are in inches.</summary>
+    ''' <summary>Base of the report controls. Left and Top are in inches.</summary>
     Public MustInherit Class ARControl
         Public Property Name As String = ""
         Public Property Visible As Boolean = True
         Public Property Left As Single
         Public Property Top As Single
-        Public Property Width As Single
-        Public Property Height As Single
 
         ''' <summary>The text a run writes for this control; empty for controls without text.</summary>
         Friend Overridable ReadOnly Property PlainText As String
@@ -87,7 +85,6 @@ Namespace DataDynamics.ActiveReports
     Public MustInherit Class Section
         Public Property Name As String = ""
         Public Property Visible As Boolean = True
-        Public Property Height As Single
         Public ReadOnly Property Controls As ControlCollection = New ControlCollection()
     End Class
 

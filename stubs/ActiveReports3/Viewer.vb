@@ -71,24 +71,9 @@ Namespace DataDynamics.ActiveReports.Toolbar
             OnChanged(Me, EventArgs.Empty)
         End Sub
 
-        Protected Overrides Sub SetItem(index As Integer, item As Tool)
-            RemoveHandler Me(index).Changed, AddressOf OnChanged
-            MyBase.SetItem(index, item)
-            AddHandler item.Changed, AddressOf OnChanged
-            OnChanged(Me, EventArgs.Empty)
-        End Sub
-
         Protected Overrides Sub RemoveItem(index As Integer)
             RemoveHandler Me(index).Changed, AddressOf OnChanged
             MyBase.RemoveItem(index)
-            OnChanged(Me, EventArgs.Empty)
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            For Each item As Tool In Me
-                RemoveHandler item.Changed, AddressOf OnChanged
-            Next
-            MyBase.ClearItems()
             OnChanged(Me, EventArgs.Empty)
         End Sub
 
