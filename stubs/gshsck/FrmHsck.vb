@@ -5,8 +5,7 @@ Namespace gshsck
 
     ''' <summary>
     ''' Licence check form. No key is ever found: when shown it says so and closes itself after
-    ''' 2 seconds (or once a dialog that disables it has closed), so the application's startup
-    ''' timer sees a disposed form and ends the program.
+    ''' 2 seconds, so the application's startup timer sees a disposed form and ends the program.
     ''' </summary>
     Public Class FrmHsck
         Inherits Form
@@ -48,15 +47,11 @@ Namespace gshsck
             _closeTimer.Start()
         End Sub
 
-        ' A form that a modal dialog has disabled ignores Close under Mono, so the timer goes on
-        ' trying, every 0.2 seconds after the first, until the form has really closed.
+        ' Dispose, not Close: under Mono a form that a modal dialog has disabled ignores Close.
         Private Sub CloseTimer_Tick(ByVal sender As Object, ByVal e As EventArgs)
-            _closeTimer.Interval = 200
-            Me.Close()
-            If Me.IsDisposed Then
-                _closeTimer.Stop()
-                _closeTimer.Dispose()
-            End If
+            _closeTimer.Stop()
+            _closeTimer.Dispose()
+            Me.Dispose()
         End Sub
 
     End Class
