@@ -46,6 +46,14 @@ Public Class LibraryTests
         Assert.Equal(ClsCH.CalcResult.Complete, si.ClacStart())
         Assert.Equal("0.139026", si.DrInitialCalcData("単位断面積当り張力 f1"))
         Assert.Equal("13.415", si.DtGasenTensionCalcData.Rows(0)(0))
+        ' 西幹線 ends on two suspension towers: its last section is the spans of 310 m and 290 m.
+        For Each siPrint As Boolean In {False, True}
+            Dim data As ClsDataClipping = Input("2600", "98", "49", False)
+            data.DtKinsen("LS004") = ClsDB.GetKinsenDt(Nothing)
+            Dim lastSection As New ClsCalc(data, siPrint)
+            lastSection.ClacStart()
+            Assert.Equal({"300", "300"}, {lastSection.DtKeikanData.Rows(2)("等価径間"), lastSection.DtKeikanData.Rows(3)("等価径間")})
+        Next
     End Sub
 
     <Fact>

@@ -605,12 +605,12 @@ Public Class ClsCalc
             ' the point at which the site of the EQTI include
             While _dtKinsen.Rows(Last_EQTI_span + 1).Item("碍子0K_1T").ToString.Contains("0")
 
-                Sr_Sum = Sr_Sum + CType(_dtKinsen.Rows(Last_EQTI_span + 1).Item("S(ｍ)"), Decimal)
-                Sr_Sum2 = Sr_Sum2 + Math.Pow(CType(_dtKinsen.Rows(Last_EQTI_span + 1).Item("S(ｍ)"), Decimal), 3)
-
                 If Last_EQTI_span + 1 = _dtKinsen.Rows.Count - 1 Then
                     Exit While
                 End If
+
+                Sr_Sum = Sr_Sum + CType(_dtKinsen.Rows(Last_EQTI_span + 1).Item("S(ｍ)"), Decimal)
+                Sr_Sum2 = Sr_Sum2 + Math.Pow(CType(_dtKinsen.Rows(Last_EQTI_span + 1).Item("S(ｍ)"), Decimal), 3)
 
                 Last_EQTI_span = Last_EQTI_span + 1
             End While
@@ -854,12 +854,12 @@ ensyu100:
             ' the point at which the site of the EQTI include
             While _dtKinsen.Rows(Last_EQTI_span + 1).Item("碍子0K_1T").ToString.Contains("0")
 
-                Sr_Sum = Sr_Sum + CType(_dtKinsen.Rows(Last_EQTI_span + 1).Item("S(ｍ)"), Decimal)
-                Sr_Sum2 = Sr_Sum2 + Math.Pow(CType(_dtKinsen.Rows(Last_EQTI_span + 1).Item("S(ｍ)"), Decimal), 3)
-
                 If Last_EQTI_span + 1 = _dtKinsen.Rows.Count - 1 Then
                     Exit While
                 End If
+
+                Sr_Sum = Sr_Sum + CType(_dtKinsen.Rows(Last_EQTI_span + 1).Item("S(ｍ)"), Decimal)
+                Sr_Sum2 = Sr_Sum2 + Math.Pow(CType(_dtKinsen.Rows(Last_EQTI_span + 1).Item("S(ｍ)"), Decimal), 3)
 
                 Last_EQTI_span = Last_EQTI_span + 1
             End While
