@@ -363,7 +363,7 @@ Public Class ClsDB
                 cm.CommandText = sql
                 da.Fill(dt)
                 'DB反映
-                _DtMaster = dt
+                _DtMaster = dt.Copy()
             Catch ex As Exception
                 'dbmasterへのアクセス失敗
                 MessageBoxCust.Show(KinsenSekouMdbName & "へのアクセスに失敗しました。", "Connection Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -375,7 +375,7 @@ Public Class ClsDB
                 da.Dispose()
             End Try
 
-            Return _DtMaster
+            Return _DtMaster.Copy()
         End Using
 
     End Function

@@ -65,12 +65,13 @@ Public Class ClsMsp
 
         Try
 
-            ' If ShowDialog throws, the function returns its default value, DialogResult.None.
+            ' If ShowDialog throws, the error is shown and the function returns its default value,
+            ' DialogResult.None.
             KinsenDataMainte = frm.ShowDialog()
             Exit Function
 
         Catch ex As Exception
-
+            Gslsn08.Win.Forms.MessageBoxCust.Show(ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             ' The passed form is always disposed here, so the caller must not reuse it afterwards.
             frm.Dispose()
@@ -99,7 +100,7 @@ Public Class ClsMsp
             Exit Function
 
         Catch ex As Exception
-
+            Gslsn08.Win.Forms.MessageBoxCust.Show(ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             frm.Dispose()
         End Try
