@@ -146,7 +146,7 @@ Public Class FrmMain
         End Select
 
         My.Settings.FrmMainLocationSave = True
-        My.Settings.FrmMainLocation = Me.Location
+        My.Settings.FrmMainLocation = If(Me.WindowState = FormWindowState.Normal, Me.Location, Me.RestoreBounds.Location)
 
         My.Settings.Save()
 
