@@ -17,7 +17,7 @@ Partial Public Class ARptMain
     ''' Runs once per report run and fills the header fields before the detail and tension
     ''' subreports are attached, so the wait dialog must already be open.
     ''' </summary>
-    Private Sub ARptTMain_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub ARptMain_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
 
         ' Matches the four NowCount steps below; change both together if a section is added or
         ' removed.

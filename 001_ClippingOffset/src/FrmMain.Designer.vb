@@ -29,7 +29,7 @@ Partial Class FrmMain
         Dim Label8 As System.Windows.Forms.Label
         Dim Label6 As System.Windows.Forms.Label
         Dim Label10 As System.Windows.Forms.Label
-        Dim Lable9 As System.Windows.Forms.Label
+        Dim Label9 As System.Windows.Forms.Label
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmMain))
         Me.msp = New System.Windows.Forms.MenuStrip
         Me.tsmFile = New System.Windows.Forms.ToolStripMenuItem
@@ -96,7 +96,7 @@ Partial Class FrmMain
         Label8 = New System.Windows.Forms.Label
         Label6 = New System.Windows.Forms.Label
         Label10 = New System.Windows.Forms.Label
-        Lable9 = New System.Windows.Forms.Label
+        Label9 = New System.Windows.Forms.Label
         Me.msp.SuspendLayout()
         Me.gpbK01Tani.SuspendLayout()
         Me.gpbMessage.SuspendLayout()
@@ -171,14 +171,14 @@ Partial Class FrmMain
         Label10.TabIndex = 4
         Label10.Text = "低温季 ----------> 温度 ：          [℃]      風圧 ："
         '
-        'Lable9
+        'Label9
         '
-        Lable9.AutoSize = True
-        Lable9.Location = New System.Drawing.Point(16, 88)
-        Lable9.Name = "Lable9"
-        Lable9.Size = New System.Drawing.Size(323, 12)
-        Lable9.TabIndex = 4
-        Lable9.Text = "高温季 ----------> 温度 ：          [℃]      風圧 ："
+        Label9.AutoSize = True
+        Label9.Location = New System.Drawing.Point(16, 88)
+        Label9.Name = "Label9"
+        Label9.Size = New System.Drawing.Size(323, 12)
+        Label9.TabIndex = 4
+        Label9.Text = "高温季 ----------> 温度 ：          [℃]      風圧 ："
         '
         'msp
         '
@@ -488,7 +488,7 @@ Partial Class FrmMain
         Me.gpbSekkeiJyouken.Controls.Add(Label6)
         Me.gpbSekkeiJyouken.Controls.Add(Label8)
         Me.gpbSekkeiJyouken.Controls.Add(Label10)
-        Me.gpbSekkeiJyouken.Controls.Add(Lable9)
+        Me.gpbSekkeiJyouken.Controls.Add(Label9)
         Me.gpbSekkeiJyouken.Controls.Add(Me.lblWindPreKouonkiTani)
         Me.gpbSekkeiJyouken.Controls.Add(Me.lblWindPreTeionkiTani)
         Me.gpbSekkeiJyouken.Controls.Add(Me.lblTmaxTani)

@@ -156,13 +156,13 @@ Public Class FrmMain
 
     End Sub
 
-    Private Sub FrmTMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         EnterFocus(sender, e)
 
     End Sub
 
-    Private Sub btnPrint_Click(ByVal seder As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
         Print()
 
@@ -216,13 +216,13 @@ Public Class FrmMain
     End Sub
 
 
-    Private Sub btnPreDataimport_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPreDataImport.MouseEnter
+    Private Sub btnPreDataImport_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPreDataImport.MouseEnter
 
         HelpPreDataImport()
 
     End Sub
 
-    Private Sub cmbKihonJyouken_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLineSelect.Enter
+    Private Sub cmbLineSelect_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLineSelect.Enter
 
         Dim cmb As ComboBox = CType(sender, ComboBox)
         HelpLineSelect(cmb)

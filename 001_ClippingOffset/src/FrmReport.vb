@@ -32,8 +32,8 @@ Public Class FrmReport
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
         _IstFrmReport = Me
 
-        ' frmMain.IstFrmMain must be set before this form is constructed.
-        _inputData = frmMain.IstFrmMain.InputValueData
+        ' FrmMain.IstFrmMain must be set before this form is constructed.
+        _inputData = FrmMain.IstFrmMain.InputValueData
     End Sub
 
     Private Sub FrmReport_Load(ByVal sender As System.Object, ByVal e As EventArgs) Handles Me.Load
@@ -55,7 +55,7 @@ Public Class FrmReport
     ''' エクスポート処理
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub Viewer1_ToolClick(ByVal sender As Object, ByVal e As DataDynamics.ActiveReports.Toolbar.ToolClickEventArgs) _
+    Private Sub Viewer_ToolClick(ByVal sender As Object, ByVal e As DataDynamics.ActiveReports.Toolbar.ToolClickEventArgs) _
                                   Handles Viewer.ToolClick
         Try
             Select Case e.Tool.Id
@@ -88,7 +88,7 @@ Public Class FrmReport
     ''' <remarks></remarks>
     Private Sub AReport()
         '待機用フォームを生成
-        Using dlg As New dlgWait(frmMain.IstFrmMain)
+        Using dlg As New dlgWait(FrmMain.IstFrmMain)
             ' Using closes and disposes the wait dialog whether generation succeeds or fails.
             Try
                 'ウエイトフォーム表示
@@ -166,7 +166,7 @@ Public Class FrmReport
         btn.ImageIndex = 13
         btn.ButtonStyle = DataDynamics.ActiveReports.Toolbar.ButtonStyle.TextAndIcon
         btn.Caption = "PDFの保存"
-        ' Viewer1_ToolClick dispatches on this Id.
+        ' Viewer_ToolClick dispatches on this Id.
         btn.Id = 1000
         btn.ToolTip = "PDF形式で保存"
 
