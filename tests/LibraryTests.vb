@@ -34,7 +34,7 @@ Public Class LibraryTests
     <Fact>
     Public Sub Calc_ComputesInBothUnitSystemsOverTheTemperatureList()
         Dim cgs As New ClsCalc(Input("2600", "98", "49", False), False)
-        Assert.Equal(ClsCH.CalcResult.Complete, cgs.ClacStart())
+        Assert.Equal(ClsCH.CalcResult.Complete, cgs.CalcStart())
         Assert.Equal({"-10", "+5", "+20", "+35"}, cgs.DtGasenTensionCalcData.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName))
         Assert.Equal("14.1767", cgs.DrInitialCalcData("単位断面積当り張力 f1"))
         Assert.Equal("1367.8", cgs.DtGasenTensionCalcData.Rows(0)(0))
@@ -43,7 +43,7 @@ Public Class LibraryTests
         Assert.Equal("―", spans.Rows(2)("クリッピングオフセット鉄塔"))
         Assert.Equal(5, cgs.DtClippingOffsetCalcData.Rows.Count)
         Dim si As New ClsCalc(Input("2600", "98", "49", False), True)
-        Assert.Equal(ClsCH.CalcResult.Complete, si.ClacStart())
+        Assert.Equal(ClsCH.CalcResult.Complete, si.CalcStart())
         Assert.Equal("0.139026", si.DrInitialCalcData("単位断面積当り張力 f1"))
         Assert.Equal("13.415", si.DtGasenTensionCalcData.Rows(0)(0))
         ' 西幹線 ends on two suspension towers: its last section is the spans of 310 m and 290 m.
@@ -51,7 +51,7 @@ Public Class LibraryTests
             Dim data As ClsDataClipping = Input("2600", "98", "49", False)
             data.DtKinsen("LS004") = ClsDB.GetKinsenDt(Nothing)
             Dim lastSection As New ClsCalc(data, siPrint)
-            lastSection.ClacStart()
+            lastSection.CalcStart()
             Assert.Equal({"300", "300"}, {lastSection.DtKeikanData.Rows(2)("等価径間"), lastSection.DtKeikanData.Rows(3)("等価径間")})
         Next
     End Sub
@@ -59,7 +59,7 @@ Public Class LibraryTests
     <Fact>
     Public Sub Calc_ReportsAFailedTensioningSearch()
         Dim calc As New ClsCalc(Input("100", "98", "49", False), False)
-        Assert.NotEqual(ClsCH.CalcResult.Complete, calc.ClacStart())
+        Assert.NotEqual(ClsCH.CalcResult.Complete, calc.CalcStart())
         Assert.Null(calc.DtClippingOffsetCalcData)
     End Sub
 

@@ -1088,7 +1088,7 @@ Public Class FrmMain
                 dlgNow.Show()
                 Application.DoEvents()
             End If
-            CalcStart = ifmCalc.ClacStart()
+            CalcStart = ifmCalc.CalcStart()
         End Using
 
         Me._IstCalcData = ifmCalc

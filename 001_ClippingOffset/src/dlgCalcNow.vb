@@ -1,7 +1,7 @@
 Public Class dlgCalcNow
 
     'インスタンス変数
-    Private Shared _IstDlgWait As dlgCalcNow
+    Private Shared _IstDlgCalcNow As dlgCalcNow
     Private _IstFrmOwner As System.Windows.Forms.Form
 
     Public Sub New(ByVal owner As System.Windows.Forms.Form)
@@ -12,22 +12,22 @@ Public Class dlgCalcNow
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
         _IstFrmOwner = owner
 
-        ' The latest instance is exposed through IstDialogWait until it is disposed.
-        _IstDlgWait = Me
+        ' The latest instance is exposed through IstDialogCalcNow until it is disposed.
+        _IstDlgCalcNow = Me
         Me.TopMost = True
 
 
     End Sub
 
-    Public Shared ReadOnly Property IstDialogWait() As dlgCalcNow
+    Public Shared ReadOnly Property IstDialogCalcNow() As dlgCalcNow
         Get
-            Return _IstDlgWait
+            Return _IstDlgCalcNow
         End Get
     End Property
 
 
     Private Sub dlgCalcNow_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        _IstDlgWait = Nothing
+        _IstDlgCalcNow = Nothing
 
     End Sub
 

@@ -86,7 +86,7 @@ Public Class ClsCalc
     ''' <summary>初期計算結果</summary>
     Public ReadOnly Property DrInitialCalcData() As DataRow
         Get
-            ' Available only after ClacStart has built the table, and it holds the rounded
+            ' Available only after CalcStart has built the table, and it holds the rounded
             ' display strings.
             Return _DtInitialCalcData.Rows(0)
         End Get
@@ -111,7 +111,7 @@ Public Class ClsCalc
         Get
 
             ' Built from _Sr and _Psw, which the 架線 stage sets, so this is valid only after
-            ' ClacStart.
+            ' CalcStart.
             Dim dt As New DataTable("【径間データ】")
             dt.Columns.Add("鉄塔～鉄塔", GetType(String))
             dt.Columns.Add("S(ｍ)", GetType(String))
@@ -256,7 +256,7 @@ Public Class ClsCalc
     ''' Stages run in a fixed order, and each one reads fields the previous one sets:
     ''' _dtInitial, then the _gasen arrays and tables, then the _kinsen ones.
     ''' </summary>
-    Public Function ClacStart() As ClsCH.CalcResult
+    Public Function CalcStart() As ClsCH.CalcResult
 
         '初期計算結果
         Dim dtInitial As DataTable
