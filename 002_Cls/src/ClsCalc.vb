@@ -440,10 +440,10 @@ Public Class ClsCalc
         ' Same steps as CalcInitialCGS, but with SI weight, Tmax and wind loads. The ice load
         ' is converted from its CGS formula.
         Dim deltaCgs As Double       ' δ    単位断面積長さ当り重量(CGS単位系)
-        Dim f1Cgs As Double          ' f1   最大使用張力時の単位断面積当り張力
-        Dim windPreCgs As Double     ' ω    風圧荷重
-        Dim windSleetCgs As Double   ' 　　 風圧荷重(低温季)
-        Dim sleetCgs As Double       ' 　　 雨雪荷重
+        Dim f1Si As Double           ' f1   最大使用張力時の単位断面積当り張力
+        Dim windPreSi As Double      ' ω    風圧荷重
+        Dim windSleetSi As Double    ' 　　 風圧荷重(低温季)
+        Dim sleetSi As Double        ' 　　 雨雪荷重
         Dim kWt As Integer
         Dim kSl As Integer
         Dim q1 As Double             ' 負荷係数q1
@@ -465,16 +465,16 @@ Public Class ClsCalc
 
         'f1　単位断面積当り張力
         '最大使用張力を合計断面積で除した値
-        f1Cgs = Convert.ToDouble(_tMaxSi / _powerLineAllDanmenseki)
+        f1Si = Convert.ToDouble(_tMaxSi / _powerLineAllDanmenseki)
 
         'ω 風圧荷重
         '高温時風圧荷重
-        windPreCgs = CType(_windPreKouonkiSi * _powerLineChokkei * 0.001D, Double)
+        windPreSi = CType(_windPreKouonkiSi * _powerLineChokkei * 0.001D, Double)
 
         '低温季の風圧荷重
-        windSleetCgs = CType(_windPreTeionkiSi * (_powerLineChokkei + 2 * _sleetTeionki) * 0.001D, Double)
+        windSleetSi = CType(_windPreTeionkiSi * (_powerLineChokkei + 2 * _sleetTeionki) * 0.001D, Double)
         '支渉時の雨雪荷重
-        sleetCgs = ConvertSn.TaniTrans(CType(2.827433388230813914614D * _sleetTeionki * (_powerLineChokkei + _sleetTeionki) * 0.001D, Decimal), ConvertSn.TaniTrans_Type.Cgs_Si_Weight)
+        sleetSi = ConvertSn.TaniTrans(CType(2.827433388230813914614D * _sleetTeionki * (_powerLineChokkei + _sleetTeionki) * 0.001D, Decimal), ConvertSn.TaniTrans_Type.Cgs_Si_Weight)
 
         '負荷係数qk
         kWt = 0
@@ -484,34 +484,34 @@ Public Class ClsCalc
         q1 = 0.0625 * Math.Pow(kWt, 2)
         q2 = q1 * (_powerLineChokkei + CType(2 * kSl, Decimal)) * 0.001
         q3 = CType(2.827433388230813914614D * kSl * (_powerLineChokkei + CType(kSl, Decimal)) * 0.001, Double)
-        qh = Math.Sqrt(Math.Pow(_powerLineWeightSi, 2) + Math.Pow(windPreCgs, 2)) / _powerLineWeightSi
-        ql = Math.Sqrt(Math.Pow((_powerLineWeightSi + sleetCgs), 2) + Math.Pow(windSleetCgs, 2)) / _powerLineWeightSi
+        qh = Math.Sqrt(Math.Pow(_powerLineWeightSi, 2) + Math.Pow(windPreSi, 2)) / _powerLineWeightSi
+        ql = Math.Sqrt(Math.Pow((_powerLineWeightSi + sleetSi), 2) + Math.Pow(windSleetSi, 2)) / _powerLineWeightSi
 
         '計算状態負荷係数qk
         qk = Math.Sqrt(Math.Pow((_powerLineWeightSi + q3), 2) + Math.Pow(q2, 2)) / _powerLineWeightSi
 
         If ql < qh Then
             ' δ is kept in CGS, so it is converted to SI weight before it divides f1.
-            Sc = CType(f1Cgs / Convert.ToDouble(ConvertSn.TaniTrans(Convert.ToDecimal(deltaCgs), ConvertSn.TaniTrans_Type.Cgs_Si_Weight)) * Math.Sqrt((24 * _powerLineSenBouchouKeisuu * (_tempKouonki - _tempTeionki)) / (qh ^ 2 - ql ^ 2)), Double)
+            Sc = CType(f1Si / Convert.ToDouble(ConvertSn.TaniTrans(Convert.ToDecimal(deltaCgs), ConvertSn.TaniTrans_Type.Cgs_Si_Weight)) * Math.Sqrt((24 * _powerLineSenBouchouKeisuu * (_tempKouonki - _tempTeionki)) / (qh ^ 2 - ql ^ 2)), Double)
         Else
             Sc = 0
         End If
 
         '高温季の臨界温度
-        tc1 = _tempKouonki + CType(f1Cgs * (1 - 1 / qh) / _powerLineSenBouchouKeisuu / _powerLineDanseikeisuuSi, Double)
+        tc1 = _tempKouonki + CType(f1Si * (1 - 1 / qh) / _powerLineSenBouchouKeisuu / _powerLineDanseikeisuuSi, Double)
         '高温季の臨界張力
         tensionC1 = CType(_tMaxSi / qh, Double)
 
         '低温季の臨界温度
-        tc2 = CType(_tempTeionki + f1Cgs * (1 - 1 / ql) / _powerLineSenBouchouKeisuu / _powerLineDanseikeisuuSi, Double)
+        tc2 = CType(_tempTeionki + f1Si * (1 - 1 / ql) / _powerLineSenBouchouKeisuu / _powerLineDanseikeisuuSi, Double)
         '低温季の臨界張力
         tensionC2 = CType(_tMaxSi / ql, Double)
 
-        dt.Rows.Add(New Object() {deltaCgs.ToString("0.000"), f1Cgs.ToString("0.000000"), qh.ToString("0.0000"), ql.ToString("0.0000"), qk.ToString("0.0000"), Sc.ToString("0.0"), tc1.ToString("0.0"), tc2.ToString("0.0"), tensionC1.ToString("0.00"), tensionC2.ToString("0.00"), windPreCgs, windSleetCgs, sleetCgs, q2, q3})
+        dt.Rows.Add(New Object() {deltaCgs.ToString("0.000"), f1Si.ToString("0.000000"), qh.ToString("0.0000"), ql.ToString("0.0000"), qk.ToString("0.0000"), Sc.ToString("0.0"), tc1.ToString("0.0"), tc2.ToString("0.0"), tensionC1.ToString("0.00"), tensionC2.ToString("0.00"), windPreSi, windSleetSi, sleetSi, q2, q3})
 
         _dtInitial = dt.Clone
 
-        _dtInitial.Rows.Add(New Object() {deltaCgs, f1Cgs, qh, ql, qk, Sc, tc1, tc2, tensionC1, tensionC2, windPreCgs, windSleetCgs, sleetCgs, q2, q3})
+        _dtInitial.Rows.Add(New Object() {deltaCgs, f1Si, qh, ql, qk, Sc, tc1, tc2, tensionC1, tensionC2, windPreSi, windSleetSi, sleetSi, q2, q3})
 
     End Sub
 #End Region
@@ -1020,29 +1020,29 @@ ensyu100:
         Dim cnt As Integer
         Dim StartValue As Double
         Dim EndValue As Double
-        Dim TesionHigh As Double
-        Dim TesionSum As Double
+        Dim TensionHigh As Double
+        Dim GasenLength As Double
         Dim e_count As Integer
-        Dim Iwb As Double
+        Dim GasenChidoValue As Double
         Dim rtnValue As ClsCH.CalcResult
         Dim RecuHS(_tettouCount - 1) As Double
-        Dim ChidoSum As Double
+        Dim KinsenLength As Double
         Dim i2_count As Integer
 
         Dim KinsenChido(,) As Double
         Dim KinsenTension(,) As Double
 
-        Dim Tenten As Double
-        Dim suihø As Double
+        Dim SuiheiTension As Double
+        Dim KinsenChidoValue As Double
         Dim lo As Double
         Dim wb As Double
 
         cnt = 0
-        TesionSum = 0
-        Iwb = 0
+        GasenLength = 0
+        GasenChidoValue = 0
 
-        'Initialize ChidoSum
-        ChidoSum = 0
+        'Initialize KinsenLength
+        KinsenLength = 0
 
         'Initialize KinsenChido and KinsenTension
         ReDim KinsenTension(_keikanCount - 1, _tempView.Length - 1)
@@ -1087,13 +1087,13 @@ ensyu100:
                     Else
 
                         '計算ループ //
-                        TesionSum = 0
+                        GasenLength = 0
                         ' Target wire length of the section, from the 架線 sags. Each span
                         ' contributes S·(1 + 8D²/(3S²)) + H²/(2S). Example: S = 300, D = 9 and
                         ' H = 30 give 300.72 + 1.5 = 302.22 m.
                         For j As Integer = cnt To i_cnt - 1
-                            Iwb = _gasenChido(j, e_count)
-                            TesionSum += CDec(_dtKinsen.Rows(j + 1).Item("S(ｍ)")) * (1.0# + 8.0# * (Iwb / CDec(_dtKinsen.Rows(j + 1).Item("S(ｍ)"))) ^ 2 / 3.0#) + CDec(_dtKinsen.Rows(j + 1).Item("H(ｍ)")) ^ 2 / 2.0# / CDec(_dtKinsen.Rows(j + 1).Item("S(ｍ)"))
+                            GasenChidoValue = _gasenChido(j, e_count)
+                            GasenLength += CDec(_dtKinsen.Rows(j + 1).Item("S(ｍ)")) * (1.0# + 8.0# * (GasenChidoValue / CDec(_dtKinsen.Rows(j + 1).Item("S(ｍ)"))) ^ 2 / 3.0#) + CDec(_dtKinsen.Rows(j + 1).Item("H(ｍ)")) ^ 2 / 2.0# / CDec(_dtKinsen.Rows(j + 1).Item("S(ｍ)"))
                         Next
 
                         '緊線の張力計算開始値
@@ -1102,10 +1102,10 @@ ensyu100:
                         ' Tmax. The first trial is 100 + (Tmax − 110)/2, e.g. 1045 for a Tmax
                         ' of 2000.
                         EndValue = _tMaxCgs
-                        TesionHigh = StartValue + (CType(_tMaxCgs, Double) - (StartValue + 10)) / 2
+                        TensionHigh = StartValue + (CType(_tMaxCgs, Double) - (StartValue + 10)) / 2
 
                         While True
-                            RecuHS(cnt) = TesionHigh
+                            RecuHS(cnt) = TensionHigh
 
                             For i2_count = cnt To i_cnt
                                 If (i2_count <> cnt) Then
@@ -1119,21 +1119,21 @@ ensyu100:
                                     wb = _powerLineWeightCgs
                                     ' NaN means the quadratic in CalcSuiheiTension had no real
                                     ' root, and the stage stops with NaNException.
-                                    Tenten = CalcSuiheiTension(wb, lo, RecuHS(i2_count - 1), RecuHS(i2_count))
+                                    SuiheiTension = CalcSuiheiTension(wb, lo, RecuHS(i2_count - 1), RecuHS(i2_count))
 
-                                    If Double.IsNaN(Tenten) Then
+                                    If Double.IsNaN(SuiheiTension) Then
                                         Return ClsCH.CalcResult.NaNException
                                     End If
 
                                     '緊線張力データテーブル作成
-                                    KinsenTension(i2_count - 1, e_count) = Tenten
-                                    dtTension_kinsen.Rows(i2_count - 1).Item(e_count) = Tenten.ToString("0.0")
+                                    KinsenTension(i2_count - 1, e_count) = SuiheiTension
+                                    dtTension_kinsen.Rows(i2_count - 1).Item(e_count) = SuiheiTension.ToString("0.0")
 
                                 End If
                             Next
 
                             '緊線弛度計算
-                            ChidoSum = 0
+                            KinsenLength = 0
                             For i3_count As Integer = cnt To i_cnt - 1
                                 ' Reads the tensions written in the loop above, which covers
                                 ' spans cnt to i_cnt − 1 in the same pass. Sag is w·S²/(8T),
@@ -1142,32 +1142,32 @@ ensyu100:
                                 '緊線弛度データテーブル作成
                                 dtChido_kinsen.Rows(i3_count).Item(e_count) = KinsenChido(i3_count, e_count).ToString("0.00")
 
-                                suihø = KinsenChido(i3_count, e_count)
-                                ChidoSum += CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)")) * (1.0# + 8.0# * (suihø / CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)"))) ^ 2 / 3.0#) + CDec(_dtKinsen.Rows(i3_count + 1).Item("H(ｍ)")) ^ 2 / 2.0# / CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)"))
+                                KinsenChidoValue = KinsenChido(i3_count, e_count)
+                                KinsenLength += CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)")) * (1.0# + 8.0# * (KinsenChidoValue / CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)"))) ^ 2 / 3.0#) + CDec(_dtKinsen.Rows(i3_count + 1).Item("H(ｍ)")) ^ 2 / 2.0# / CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)"))
 
                             Next
 
                             ' Lengths are compared at 2 decimals. A wire shorter than the
                             ' target means the trial tension is too high, so the upper bound
                             ' moves down. A longer wire raises the lower bound instead.
-                            If MathSn.MyRound(ChidoSum, 2, False, "") = MathSn.MyRound(TesionSum, 2, False, "") Then
+                            If MathSn.MyRound(KinsenLength, 2, False, "") = MathSn.MyRound(GasenLength, 2, False, "") Then
                                 cnt = i_cnt
                                 Exit While
-                            ElseIf MathSn.MyRound(ChidoSum, 2, False, "") < MathSn.MyRound(TesionSum, 2, False, "") Then
-                                EndValue = TesionHigh
-                                TesionHigh -= (TesionHigh - StartValue) / 2
+                            ElseIf MathSn.MyRound(KinsenLength, 2, False, "") < MathSn.MyRound(GasenLength, 2, False, "") Then
+                                EndValue = TensionHigh
+                                TensionHigh -= (TensionHigh - StartValue) / 2
 
                                 ' The interval can no longer shrink, so the search ends with
                                 ' InfinityLoopException rather than repeating the same trial.
-                                If TesionHigh = StartValue Then
+                                If TensionHigh = StartValue Then
                                     Return ClsCH.CalcResult.InfinityLoopException
                                 End If
-                            ElseIf MathSn.MyRound(ChidoSum, 2, False, "") > MathSn.MyRound(TesionSum, 2, False, "") Then
+                            ElseIf MathSn.MyRound(KinsenLength, 2, False, "") > MathSn.MyRound(GasenLength, 2, False, "") Then
 
-                                StartValue = TesionHigh
-                                TesionHigh += (EndValue - TesionHigh) / 2
+                                StartValue = TensionHigh
+                                TensionHigh += (EndValue - TensionHigh) / 2
 
-                                If EndValue = TesionHigh Then
+                                If EndValue = TensionHigh Then
                                     Return ClsCH.CalcResult.InfinityLoopException
                                 End If
 
@@ -1197,29 +1197,29 @@ ensyu100:
         Dim cnt As Integer
         Dim StartValue As Double
         Dim EndValue As Double
-        Dim TesionHigh As Double
-        Dim TesionSum As Double
+        Dim TensionHigh As Double
+        Dim GasenLength As Double
         Dim e_count As Integer
-        Dim Iwb As Double
+        Dim GasenChidoValue As Double
         Dim rtnValue As ClsCH.CalcResult
         Dim RecuHS(_tettouCount - 1) As Double
-        Dim ChidoSum As Double
+        Dim KinsenLength As Double
         Dim i2_count As Integer
 
         Dim KinsenChido(,) As Double
         Dim KinsenTension(,) As Double
 
-        Dim Tenten As Double
-        Dim suihø As Double
+        Dim SuiheiTension As Double
+        Dim KinsenChidoValue As Double
         Dim lo As Double
         Dim wb As Double
 
         cnt = 0
-        TesionSum = 0
-        Iwb = 0
+        GasenLength = 0
+        GasenChidoValue = 0
 
-        'Initialize ChidoSum
-        ChidoSum = 0
+        'Initialize KinsenLength
+        KinsenLength = 0
 
         'Initialize KinsenChido and KinsenTension
         ReDim KinsenTension(_keikanCount - 1, _tempView.Length - 1)
@@ -1258,10 +1258,10 @@ ensyu100:
                     Else
 
                         '計算ループ //
-                        TesionSum = 0
+                        GasenLength = 0
                         For j As Integer = cnt To i_cnt - 1
-                            Iwb = _gasenChido(j, e_count)
-                            TesionSum += CDec(_dtKinsen.Rows(j + 1).Item("S(ｍ)")) * (1.0# + 8.0# * (Iwb / CDec(_dtKinsen.Rows(j + 1).Item("S(ｍ)"))) ^ 2 / 3.0#) + CDec(_dtKinsen.Rows(j + 1).Item("H(ｍ)")) ^ 2 / 2.0# / CDec(_dtKinsen.Rows(j + 1).Item("S(ｍ)"))
+                            GasenChidoValue = _gasenChido(j, e_count)
+                            GasenLength += CDec(_dtKinsen.Rows(j + 1).Item("S(ｍ)")) * (1.0# + 8.0# * (GasenChidoValue / CDec(_dtKinsen.Rows(j + 1).Item("S(ｍ)"))) ^ 2 / 3.0#) + CDec(_dtKinsen.Rows(j + 1).Item("H(ｍ)")) ^ 2 / 2.0# / CDec(_dtKinsen.Rows(j + 1).Item("S(ｍ)"))
                         Next
 
                         '緊線の張力計算開始値
@@ -1269,10 +1269,10 @@ ensyu100:
                         ' The bounds are the CGS values 100 and 10 converted to SI, so the
                         ' search covers the same physical range.
                         EndValue = _tMaxSi
-                        TesionHigh = StartValue + (CType(_tMaxSi, Double) - (StartValue + ConvertSn.TaniTrans(New Decimal(10), ConvertSn.TaniTrans_Type.Cgs_Si_Weight))) / 2
+                        TensionHigh = StartValue + (CType(_tMaxSi, Double) - (StartValue + ConvertSn.TaniTrans(New Decimal(10), ConvertSn.TaniTrans_Type.Cgs_Si_Weight))) / 2
 
                         While True
-                            RecuHS(cnt) = TesionHigh
+                            RecuHS(cnt) = TensionHigh
 
                             For i2_count = cnt To i_cnt
                                 If (i2_count <> cnt) Then
@@ -1281,47 +1281,47 @@ ensyu100:
                                     '張力計算
                                     lo = CDec(_dtKinsen.Rows(i2_count).Item("S(ｍ)"))
                                     wb = _powerLineWeightSi
-                                    Tenten = CalcSuiheiTension(wb, lo, RecuHS(i2_count - 1), RecuHS(i2_count))
+                                    SuiheiTension = CalcSuiheiTension(wb, lo, RecuHS(i2_count - 1), RecuHS(i2_count))
 
-                                    If Double.IsNaN(Tenten) Then
+                                    If Double.IsNaN(SuiheiTension) Then
                                         Return ClsCH.CalcResult.NaNException
                                     End If
 
                                     '緊線張力データテーブル作成
-                                    KinsenTension(i2_count - 1, e_count) = Tenten
-                                    dtTension_kinsen.Rows(i2_count - 1).Item(e_count) = Tenten.ToString("0.000")
+                                    KinsenTension(i2_count - 1, e_count) = SuiheiTension
+                                    dtTension_kinsen.Rows(i2_count - 1).Item(e_count) = SuiheiTension.ToString("0.000")
 
                                 End If
                             Next
 
                             '緊線弛度計算
-                            ChidoSum = 0
+                            KinsenLength = 0
                             For i3_count As Integer = cnt To i_cnt - 1
                                 KinsenChido(i3_count, e_count) = _powerLineWeightSi * Math.Pow(CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)")), 2) / 8.0# / KinsenTension(i3_count, e_count)
                                 '緊線弛度データテーブル作成
                                 dtChido_kinsen.Rows(i3_count).Item(e_count) = KinsenChido(i3_count, e_count).ToString("0.00")
 
-                                suihø = KinsenChido(i3_count, e_count)
-                                ChidoSum += CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)")) * (1.0# + 8.0# * (suihø / CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)"))) ^ 2 / 3.0#) + CDec(_dtKinsen.Rows(i3_count + 1).Item("H(ｍ)")) ^ 2 / 2.0# / CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)"))
+                                KinsenChidoValue = KinsenChido(i3_count, e_count)
+                                KinsenLength += CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)")) * (1.0# + 8.0# * (KinsenChidoValue / CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)"))) ^ 2 / 3.0#) + CDec(_dtKinsen.Rows(i3_count + 1).Item("H(ｍ)")) ^ 2 / 2.0# / CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)"))
 
                             Next
 
-                            If MathSn.MyRound(ChidoSum, 2, False, "") = MathSn.MyRound(TesionSum, 2, False, "") Then
+                            If MathSn.MyRound(KinsenLength, 2, False, "") = MathSn.MyRound(GasenLength, 2, False, "") Then
                                 cnt = i_cnt
                                 Exit While
-                            ElseIf MathSn.MyRound(ChidoSum, 2, False, "") < MathSn.MyRound(TesionSum, 2, False, "") Then
-                                EndValue = TesionHigh
-                                TesionHigh -= (TesionHigh - StartValue) / 2
+                            ElseIf MathSn.MyRound(KinsenLength, 2, False, "") < MathSn.MyRound(GasenLength, 2, False, "") Then
+                                EndValue = TensionHigh
+                                TensionHigh -= (TensionHigh - StartValue) / 2
 
-                                If TesionHigh = StartValue Then
+                                If TensionHigh = StartValue Then
                                     Return ClsCH.CalcResult.InfinityLoopException
                                 End If
-                            ElseIf MathSn.MyRound(ChidoSum, 2, False, "") > MathSn.MyRound(TesionSum, 2, False, "") Then
+                            ElseIf MathSn.MyRound(KinsenLength, 2, False, "") > MathSn.MyRound(GasenLength, 2, False, "") Then
 
-                                StartValue = TesionHigh
-                                TesionHigh += (EndValue - TesionHigh) / 2
+                                StartValue = TensionHigh
+                                TensionHigh += (EndValue - TensionHigh) / 2
 
-                                If EndValue = TesionHigh Then
+                                If EndValue = TensionHigh Then
                                     Return ClsCH.CalcResult.InfinityLoopException
                                 End If
 
@@ -1404,26 +1404,26 @@ ensyu100:
         Dim i2_count As Integer
         Dim e_count As Integer
         Dim clipping(,) As Double
-        Dim bfh As Decimal
-        Dim bfhCalcText As String
+        Dim weight As Decimal
+        Dim strTani As String
         Dim dtClipping_offset As DataTable
 
         ReDim clipping(_keikanCount - 1, _tempView.Length - 1)
-        bfhCalcText = ""
+        strTani = ""
 
         '単位区分チェック
         If _tani Then
-            bfh = _powerLineWeightSi
-            bfhCalcText = "【SI単位系】"
+            weight = _powerLineWeightSi
+            strTani = "【SI単位系】"
 
         Else
-            bfh = _powerLineWeightCgs
-            bfhCalcText = "【CGS単位系】"
+            weight = _powerLineWeightCgs
+            strTani = "【CGS単位系】"
 
         End If
 
         'クリッピングオフセット計算結果DataTableの生成
-        dtClipping_offset = New DataTable("クリッピングオフセット計算結果" & bfhCalcText)
+        dtClipping_offset = New DataTable("クリッピングオフセット計算結果" & strTani)
 
         For e_count = 0 To _tempView.Length - 1
 
@@ -1451,7 +1451,7 @@ ensyu100:
                             ' The offset accumulates along the section: each span adds
                             ' w²·S³/24·(1/Tk² − 1/Tg²) to the previous one. Example: w = 1, S
                             ' = 300, Tk = 1000 and Tg = 1200 give 1,125,000 × 3.06e−7 ≈ 0.34.
-                            clipping(i3_count, e_count) = HT_RiSum + bfh ^ 2 * CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)")) ^ 3 / 24.0# * ((1.0# / _kinsenTension(i3_count, e_count) ^ 2) - (1.0# / _gasenTension(i3_count, e_count) ^ 2))
+                            clipping(i3_count, e_count) = HT_RiSum + weight ^ 2 * CDec(_dtKinsen.Rows(i3_count + 1).Item("S(ｍ)")) ^ 3 / 24.0# * ((1.0# / _kinsenTension(i3_count, e_count) ^ 2) - (1.0# / _gasenTension(i3_count, e_count) ^ 2))
                             dtClipping_offset.Rows(i3_count).Item(e_count) = clipping(i3_count, e_count).ToString("0.00")
                             HT_RiSum = clipping(i3_count, e_count)
                         Next
