@@ -200,7 +200,7 @@ Public Class ClsCalc
             _tempMax = CType(.TempMax, Integer)
             _tempStep = CType(.TempStep, Integer)
             'ステップ間隔から温度数を割り出す
-            Dim tempCount As Integer = CType((_tempMax - _tempMin) \ _tempStep, Integer) + 1
+            Dim tempCount As Integer = (_tempMax - _tempMin) \ _tempStep + 1
             ' Integer division drops a partial step, so _tempMax appears only when the range
             ' divides evenly. Example: −10 to 40 step 5 gives 11 values, while −10 to 38 step
             ' 5 gives 10, ending at 35. A step of 0 throws DivideByZeroException.
@@ -387,8 +387,8 @@ Public Class ClsCalc
 
         '初期設定負荷係数(高温季) qh, (低温季) ql　(CGS)
         q1 = 0.0625 * Math.Pow(kWt, 2)
-        q2 = q1 * (_powerLineChokkei + CType(2 * kSl, Decimal)) * 0.001
-        q3 = CType(2.827433388230813914614D * kSl * (_powerLineChokkei + CType(kSl, Decimal)) * 0.001, Double)
+        q2 = q1 * (_powerLineChokkei + 2 * kSl) * 0.001
+        q3 = 2.827433388230813914614D * kSl * (_powerLineChokkei + kSl) * 0.001
         ' Load factor = resultant of weight and wind ÷ weight. Example: weight 1.0 kg/m and
         ' wind 0.75 kg/m give √1.5625 = 1.25.
         qh = Math.Sqrt(Math.Pow(_powerLineWeightCgs, 2) + Math.Pow(windPreCgs, 2)) / _powerLineWeightCgs
@@ -402,20 +402,20 @@ Public Class ClsCalc
         ' Sc is formed only when ql < qh, which keeps qh² − ql² positive under the square
         ' root. Otherwise it is 0, which the 架線 stage reads as low temperature governing.
         If ql < qh Then
-            Sc = CType(f1Cgs / deltaCgs * Math.Sqrt((24 * _powerLineSenBouchouKeisuu * (_tempKouonki - _tempTeionki)) / (qh ^ 2 - ql ^ 2)), Double)
+            Sc = f1Cgs / deltaCgs * Math.Sqrt((24 * _powerLineSenBouchouKeisuu * (_tempKouonki - _tempTeionki)) / (qh ^ 2 - ql ^ 2))
         Else
             Sc = 0
         End If
 
         '高温季の臨界温度
-        tc1 = _tempKouonki + CType(f1Cgs * (1 - 1 / qh) / _powerLineSenBouchouKeisuu / _powerLineDanseikeisuuCgs, Double)
+        tc1 = _tempKouonki + f1Cgs * (1 - 1 / qh) / _powerLineSenBouchouKeisuu / _powerLineDanseikeisuuCgs
         '高温季の臨界張力
-        tensionC1 = CType(_tMaxCgs / qh, Double)
+        tensionC1 = _tMaxCgs / qh
 
         '低温季の臨界温度
-        tc2 = CType(_tempTeionki + f1Cgs * (1 - 1 / ql) / _powerLineSenBouchouKeisuu / _powerLineDanseikeisuuCgs, Double)
+        tc2 = _tempTeionki + f1Cgs * (1 - 1 / ql) / _powerLineSenBouchouKeisuu / _powerLineDanseikeisuuCgs
         '低温季の臨界張力
-        tensionC2 = CType(_tMaxCgs / ql, Double)
+        tensionC2 = _tMaxCgs / ql
 
         ' Values are added by position. W1 to W5 hold the hot-season wind load, the
         ' cold-season wind load, the ice load, q2 and q3, so this array must follow the column
@@ -474,7 +474,7 @@ Public Class ClsCalc
         '低温季の風圧荷重
         windSleetSi = CType(_windPreTeionkiSi * (_powerLineChokkei + 2 * _sleetTeionki) * 0.001D, Double)
         '支渉時の雨雪荷重
-        sleetSi = ConvertSn.TaniTrans(CType(2.827433388230813914614D * _sleetTeionki * (_powerLineChokkei + _sleetTeionki) * 0.001D, Decimal), ConvertSn.TaniTrans_Type.Cgs_Si_Weight)
+        sleetSi = ConvertSn.TaniTrans(2.827433388230813914614D * _sleetTeionki * (_powerLineChokkei + _sleetTeionki) * 0.001D, ConvertSn.TaniTrans_Type.Cgs_Si_Weight)
 
         '負荷係数qk
         kWt = 0
@@ -482,8 +482,8 @@ Public Class ClsCalc
 
         '初期設定負荷係数(高温季) qh, (低温季) ql　(SI)
         q1 = 0.0625 * Math.Pow(kWt, 2)
-        q2 = q1 * (_powerLineChokkei + CType(2 * kSl, Decimal)) * 0.001
-        q3 = CType(2.827433388230813914614D * kSl * (_powerLineChokkei + CType(kSl, Decimal)) * 0.001, Double)
+        q2 = q1 * (_powerLineChokkei + 2 * kSl) * 0.001
+        q3 = 2.827433388230813914614D * kSl * (_powerLineChokkei + kSl) * 0.001
         qh = Math.Sqrt(Math.Pow(_powerLineWeightSi, 2) + Math.Pow(windPreSi, 2)) / _powerLineWeightSi
         ql = Math.Sqrt(Math.Pow((_powerLineWeightSi + sleetSi), 2) + Math.Pow(windSleetSi, 2)) / _powerLineWeightSi
 
@@ -492,20 +492,20 @@ Public Class ClsCalc
 
         If ql < qh Then
             ' δ is kept in CGS, so it is converted to SI weight before it divides f1.
-            Sc = CType(f1Si / Convert.ToDouble(ConvertSn.TaniTrans(Convert.ToDecimal(deltaCgs), ConvertSn.TaniTrans_Type.Cgs_Si_Weight)) * Math.Sqrt((24 * _powerLineSenBouchouKeisuu * (_tempKouonki - _tempTeionki)) / (qh ^ 2 - ql ^ 2)), Double)
+            Sc = f1Si / Convert.ToDouble(ConvertSn.TaniTrans(Convert.ToDecimal(deltaCgs), ConvertSn.TaniTrans_Type.Cgs_Si_Weight)) * Math.Sqrt((24 * _powerLineSenBouchouKeisuu * (_tempKouonki - _tempTeionki)) / (qh ^ 2 - ql ^ 2))
         Else
             Sc = 0
         End If
 
         '高温季の臨界温度
-        tc1 = _tempKouonki + CType(f1Si * (1 - 1 / qh) / _powerLineSenBouchouKeisuu / _powerLineDanseikeisuuSi, Double)
+        tc1 = _tempKouonki + f1Si * (1 - 1 / qh) / _powerLineSenBouchouKeisuu / _powerLineDanseikeisuuSi
         '高温季の臨界張力
-        tensionC1 = CType(_tMaxSi / qh, Double)
+        tensionC1 = _tMaxSi / qh
 
         '低温季の臨界温度
-        tc2 = CType(_tempTeionki + f1Si * (1 - 1 / ql) / _powerLineSenBouchouKeisuu / _powerLineDanseikeisuuSi, Double)
+        tc2 = _tempTeionki + f1Si * (1 - 1 / ql) / _powerLineSenBouchouKeisuu / _powerLineDanseikeisuuSi
         '低温季の臨界張力
-        tensionC2 = CType(_tMaxSi / ql, Double)
+        tensionC2 = _tMaxSi / ql
 
         dt.Rows.Add(New Object() {deltaCgs.ToString("0.000"), f1Si.ToString("0.000000"), qh.ToString("0.0000"), ql.ToString("0.0000"), qk.ToString("0.0000"), Sc.ToString("0.0"), tc1.ToString("0.0"), tc2.ToString("0.0"), tensionC1.ToString("0.00"), tensionC2.ToString("0.00"), windPreSi, windSleetSi, sleetSi, q2, q3})
 
@@ -1024,7 +1024,6 @@ ensyu100:
         Dim GasenLength As Double
         Dim e_count As Integer
         Dim GasenChidoValue As Double
-        Dim rtnValue As ClsCH.CalcResult
         Dim RecuHS(_tettouCount - 1) As Double
         Dim KinsenLength As Double
         Dim i2_count As Integer
@@ -1034,8 +1033,6 @@ ensyu100:
 
         Dim SuiheiTension As Double
         Dim KinsenChidoValue As Double
-        Dim lo As Double
-        Dim wb As Double
 
         cnt = 0
         GasenLength = 0
@@ -1115,11 +1112,9 @@ ensyu100:
                                     RecuHS(i2_count) = RecuHS(i2_count - 1) + CDec(_dtKinsen.Rows(i2_count).Item("H(ｍ)")) * _powerLineWeightCgs
 
                                     '張力計算
-                                    lo = CDec(_dtKinsen.Rows(i2_count).Item("S(ｍ)"))
-                                    wb = _powerLineWeightCgs
                                     ' NaN means the quadratic in CalcSuiheiTension had no real
                                     ' root, and the stage stops with NaNException.
-                                    SuiheiTension = CalcSuiheiTension(wb, lo, RecuHS(i2_count - 1), RecuHS(i2_count))
+                                    SuiheiTension = CalcSuiheiTension(_powerLineWeightCgs, CDec(_dtKinsen.Rows(i2_count).Item("S(ｍ)")), RecuHS(i2_count - 1), RecuHS(i2_count))
 
                                     If Double.IsNaN(SuiheiTension) Then
                                         Return ClsCH.CalcResult.NaNException
@@ -1184,7 +1179,7 @@ ensyu100:
         _DtKinsenTensionCalcData = dtTension_kinsen
         _DtKinsenChidoCalcData = dtChido_kinsen
 
-        Return rtnValue
+        Return ClsCH.CalcResult.Complete
 
     End Function
 
@@ -1201,7 +1196,6 @@ ensyu100:
         Dim GasenLength As Double
         Dim e_count As Integer
         Dim GasenChidoValue As Double
-        Dim rtnValue As ClsCH.CalcResult
         Dim RecuHS(_tettouCount - 1) As Double
         Dim KinsenLength As Double
         Dim i2_count As Integer
@@ -1211,8 +1205,6 @@ ensyu100:
 
         Dim SuiheiTension As Double
         Dim KinsenChidoValue As Double
-        Dim lo As Double
-        Dim wb As Double
 
         cnt = 0
         GasenLength = 0
@@ -1279,9 +1271,7 @@ ensyu100:
                                     RecuHS(i2_count) = RecuHS(i2_count - 1) + CDec(_dtKinsen.Rows(i2_count).Item("H(ｍ)")) * _powerLineWeightSi
 
                                     '張力計算
-                                    lo = CDec(_dtKinsen.Rows(i2_count).Item("S(ｍ)"))
-                                    wb = _powerLineWeightSi
-                                    SuiheiTension = CalcSuiheiTension(wb, lo, RecuHS(i2_count - 1), RecuHS(i2_count))
+                                    SuiheiTension = CalcSuiheiTension(_powerLineWeightSi, CDec(_dtKinsen.Rows(i2_count).Item("S(ｍ)")), RecuHS(i2_count - 1), RecuHS(i2_count))
 
                                     If Double.IsNaN(SuiheiTension) Then
                                         Return ClsCH.CalcResult.NaNException
@@ -1338,7 +1328,7 @@ ensyu100:
         _DtKinsenTensionCalcData = dtTension_kinsen
         _DtKinsenChidoCalcData = dtChido_kinsen
 
-        Return rtnValue
+        Return ClsCH.CalcResult.Complete
 
     End Function
 
@@ -1356,7 +1346,6 @@ ensyu100:
         Dim c As Double
         Dim d As Double
         Dim h As Double
-        Dim Suihei As Double
         Dim suihei1 As Double
         Dim suihei2 As Double
 
@@ -1372,21 +1361,17 @@ ensyu100:
         h = Math.Pow(c, 2) - 4.0# * B * d
         ' A zero discriminant has a single double root, c / (2B).
         If h = 0.0# Then
-            Suihei = c / 2.0# / B
-            Return Suihei
+            Return c / 2.0# / B
         End If
 
         suihei1 = (c + Math.Sqrt(Math.Pow(c, 2) - 4.0# * B * d)) / 2.0# / B
         suihei2 = (c - Math.Sqrt(Math.Pow(c, 2) - 4.0# * B * d)) / 2.0# / B
 
         If suihei1 > suihei2 Then
-            Suihei = suihei1
-            Return Suihei
+            Return suihei1
         End If
 
-        Suihei = suihei2
-
-        Return Suihei
+        Return suihei2
 
     End Function
 
