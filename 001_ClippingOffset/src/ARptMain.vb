@@ -91,12 +91,12 @@ Partial Public Class ARptMain
 
         Else
             '弾性係数(CGS)小数単位変換(10のマイナス3乗)
-            Dim daxoSusei As String
+            Dim strDanseikeisuu As String
 
             ' Scales by 10^-3 to match the exponent label, e.g. 12000 becomes "12.00". A DBNull
             ' value makes Convert.ToDecimal throw.
-            daxoSusei = (Convert.ToDouble(Convert.ToDecimal(vPowerLine.Item("弾性係数_CGS"))) * 0.001).ToString("0.00")
-            Me.txtPlDanseikeisuu.Text = Me.txtPlDanseikeisuu.Text.Replace("@", daxoSusei)
+            strDanseikeisuu = (Convert.ToDouble(Convert.ToDecimal(vPowerLine.Item("弾性係数_CGS"))) * 0.001).ToString("0.00")
+            Me.txtPlDanseikeisuu.Text = Me.txtPlDanseikeisuu.Text.Replace("@", strDanseikeisuu)
             '弾性係数単位表示基数
             Me.txtPlDanseikeisuuTani.Text = Me.txtPlDanseikeisuuTani.Text.Replace("@@@", "kgf")
         End If

@@ -15,14 +15,14 @@ Public Class ClsMsp
 
         ' The dialog is disposed in Finally, so it is released whether ShowDialog returns or
         ' throws.
-        Dim Maverinfo As AbxVerInf = New AbxVerInf
+        Dim verInf As New AbxVerInf
 
         Try
-            Maverinfo.ShowDialog()
+            verInf.ShowDialog()
         Catch ex As Exception
 
         Finally
-            Maverinfo.Dispose()
+            verInf.Dispose()
         End Try
 
     End Sub

@@ -8,7 +8,7 @@ Public Class ComboBoxLine
     Private _calcContinue As Boolean()
     ''' <summary>選択可能な行には true それ以外の行には false が設定された配列を返却します。</summary>
     Public Function LineState(ByVal dtKinsenMaster As DataTable, ByVal dtKinsenAll As DataTable) As Boolean()
-        Dim table(dtKinsenMaster.Rows.Count - 1) As Integer
+        Dim tettouCount(dtKinsenMaster.Rows.Count - 1) As Integer
         Dim blnBack(dtKinsenMaster.Rows.Count - 1) As Boolean
         Dim blnFront(dtKinsenMaster.Rows.Count - 1) As Boolean
         Dim retBln(dtKinsenMaster.Rows.Count - 1) As Boolean
@@ -17,10 +17,10 @@ Public Class ComboBoxLine
 
         'テーブルリスト
         '明細テーブルの読み込み
-        For i As Integer = 0 To table.Length - 1
+        For i As Integer = 0 To tettouCount.Length - 1
             dv.RowFilter = "ControlCode = '" & dtKinsenMaster.Rows(i)("ControlCode").ToString & "'"
 
-            table(i) = dv.Count
+            tettouCount(i) = dv.Count
             blnBack(i) = False
             blnFront(i) = False
             retBln(i) = False
@@ -38,7 +38,7 @@ Public Class ComboBoxLine
                     End If
                 End If
 
-                If table(i) > 1 AndAlso blnFront(i) = True AndAlso blnBack(i) = True Then
+                If tettouCount(i) > 1 AndAlso blnFront(i) = True AndAlso blnBack(i) = True Then
                     retBln(i) = True
                 End If
             Next
@@ -49,7 +49,7 @@ Public Class ComboBoxLine
         Me._calcContinue = retBln
 
         'テーブルリスト
-        _TettouCount = table
+        _TettouCount = tettouCount
 
         Return retBln
 
@@ -112,7 +112,7 @@ Public Class ComboBoxLine
                 ElseIf TypeOf Me.DataSource Is DataTable Then
                     '項目の文字列を描画 
                     e.Graphics.DrawString(CType(Me.DataSource, DataTable).Rows(e.Index)(Me.DisplayMember).ToString, _
-                        e.Font, backBrush, CType(itemStartX, Single), CType(e.Bounds.Y, Single))
+                        e.Font, backBrush, itemStartX, e.Bounds.Y)
                 End If
                 'フォーカスの四角形を描画 
                 e.DrawFocusRectangle()
