@@ -352,11 +352,11 @@ Public Class FrmMain
         If ts.Equals(Me.tspAllClear) Then
             ClearAllInput(True, False)
         ElseIf ts.Equals(Me.tspCut) Then
-            ClsMsp.Cut(CType(Me, Form))
+            ClsMsp.Cut(Me)
         ElseIf ts.Equals(Me.tspCopy) Then
-            ClsMsp.Copy(CType(Me, Form))
+            ClsMsp.Copy(Me)
         ElseIf ts.Equals(Me.tspPaste) Then
-            ClsMsp.Paste(CType(Me, Form))
+            ClsMsp.Paste(Me)
         End If
 
     End Sub
@@ -576,7 +576,7 @@ Public Class FrmMain
                 Me.txtTempKouonki.Focus()
             Else
                 minV = "-50"
-                maxV = CType(Me.txtTempKouonki.Text, String)
+                maxV = Me.txtTempKouonki.Text
                 minMaxR = 0
                 roundString = "0"
             End If
@@ -600,7 +600,7 @@ Public Class FrmMain
         End If
 
         Check.CheckValueScope(textbox, minV, maxV, False, True)
-        If CType(textbox.Text, String) = "" Then
+        If textbox.Text = "" Then
             Exit Sub
         End If
         textbox.Text = MathSn.MyRoundDown(Decimal.Parse(textbox.Text), minMaxR, False, "").ToString(roundString)
@@ -657,7 +657,7 @@ Public Class FrmMain
             ElseIf Not String.IsNullOrEmpty(textbox.Text) Then
                 Dim minValue As Decimal = MathSn.MyRoundDown(CDec(Convert.ToInt32(Me.txtTempMax.Text) - Convert.ToInt32(Me.txtTempMin.Text)) / 10 + 1, 0, False, "")
                 Dim maxValue As Decimal = CDec(Convert.ToInt32(Me.txtTempMax.Text) - Convert.ToInt32(Me.txtTempMin.Text)) + 1
-                If minValue = CDec(0) Then
+                If minValue = 0 Then
                     minValue = 1
                 End If
                 minV = minValue.ToString
@@ -668,7 +668,7 @@ Public Class FrmMain
         End If
 
         Check.CheckValueScope(textbox, minV, maxV, False, True)
-        If CType(textbox.Text, String) = "" Then
+        If textbox.Text = "" Then
             Exit Sub
         End If
         textbox.Text = MathSn.MyRoundDown(Decimal.Parse(textbox.Text), minMaxR, False, "").ToString(roundString)
@@ -893,7 +893,6 @@ Public Class FrmMain
             Exit Sub
         End If
 
-        Dim o As Object = Nothing
         Dim oData As ClsDataClipping
         Using ofd As New OpenFileDialog
 
@@ -911,8 +910,7 @@ Public Class FrmMain
 
                 Try
                     'デシリアライズする
-                    o = bFormatter.Deserialize(fs)
-                    oData = DirectCast(o, ClsDataClipping)
+                    oData = DirectCast(bFormatter.Deserialize(fs), ClsDataClipping)
                 Catch ex As Exception
                     MessageBoxCust.Show("ファイルの読み込みに失敗しました。" & Environment.NewLine & "ファイルが破損している可能性があります。", "前回入力データの読込み失敗", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit Sub
@@ -1144,7 +1142,7 @@ Public Class FrmMain
     Private Sub KinsenMainte()
 
         Dim frm As New FrmKinsenTop
-        Dim answer As DialogResult = ClsMsp.KinsenDataMainte(CType(frm, Form))
+        Dim answer As DialogResult = ClsMsp.KinsenDataMainte(frm)
         If answer = Windows.Forms.DialogResult.Yes Then
             _dtKinsenMaster = ClsDB.GetKinsenMasterDt
             _dtKinsenAll = ClsDB.GetKinsenDt(Nothing)
@@ -1165,7 +1163,7 @@ Public Class FrmMain
     Private Sub PowerLineMainte()
 
         Dim frm As New FrmPowerLineDataMainte
-        Dim answer As DialogResult = ClsMsp.PowerLineDataMainte(CType(frm, Form))
+        Dim answer As DialogResult = ClsMsp.PowerLineDataMainte(frm)
         If answer = Windows.Forms.DialogResult.Yes Then
             _dtPowerLine = ClsDB.GetPowerLineDt()
             CmbPowerLineSettings()
@@ -1283,7 +1281,7 @@ Public Class FrmMain
             Else
                 Dim minValue As Decimal = MathSn.MyRoundDown(CDec(Convert.ToInt32(txtTempMax.Text) - Convert.ToInt32(txtTempMin.Text)) / 10 + 1, 0, False, "")
                 Dim maxValue As Decimal = CDec(Convert.ToInt32(txtTempMax.Text) - Convert.ToInt32(txtTempMin.Text)) + 1
-                If minValue = CDec(0) Then
+                If minValue = 0 Then
                     minValue = 1
                 End If
                 txtHelp &= "　【入力可能範囲：" & minValue.ToString & "～" & maxValue.ToString & "】"

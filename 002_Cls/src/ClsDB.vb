@@ -64,8 +64,7 @@ Public Class ClsDB
     Public Shared ReadOnly Property DtPowerLine As DataTable
         Get
 
-            Dim retDt As DataTable = _DtPowerLine.Copy()
-            Return retDt
+            Return _DtPowerLine.Copy()
 
         End Get
     End Property
@@ -87,8 +86,7 @@ Public Class ClsDB
     Public Shared ReadOnly Property DtKinsen As DataTable
         Get
 
-            Dim retDt As DataTable = _DtKinsen.Copy()
-            Return retDt
+            Return _DtKinsen.Copy()
 
         End Get
     End Property

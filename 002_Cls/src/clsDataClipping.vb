@@ -140,15 +140,13 @@ Public Class ClsDataClipping
                 _DtKinsenMaster = value.Copy()
 
             Else
-                Dim _RetDtValue As New DataTable("選択緊線マスタ")
-
                 ' Clone copies only the schema, and ImportRow then adds the selected row with its
                 ' values. For example, index 2 of a 5-row table gives a one-row table with the
                 ' same columns. An index outside the rows throws.
-                _RetDtValue = value.Clone()
-                _RetDtValue.ImportRow(value.Rows(selectIndex))
+                Dim retDtValue As DataTable = value.Clone()
+                retDtValue.ImportRow(value.Rows(selectIndex))
 
-                _DtKinsenMaster = _RetDtValue
+                _DtKinsenMaster = retDtValue
 
             End If
 
@@ -313,12 +311,10 @@ Public Class ClsDataClipping
             Else
                 ' Behaves like DtKinsenMaster: -1 keeps a copy of all rows, and any other index
                 ' keeps only that row.
-                Dim _RetDtValue As New DataTable("選択電力線")
+                Dim retDtValue As DataTable = value.Clone()
+                retDtValue.ImportRow(value.Rows(selectIndex))
 
-                _RetDtValue = value.Clone()
-                _RetDtValue.ImportRow(value.Rows(selectIndex))
-
-                _DtPowerLine = _RetDtValue
+                _DtPowerLine = retDtValue
 
             End If
 
