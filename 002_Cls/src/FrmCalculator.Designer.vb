@@ -32,7 +32,7 @@ Partial Class FrmCalculator
         Me.cmbConvertType = New Gslsn08.Win.Forms.ComboBox_Cust
         Dim lblBeforeValue As System.Windows.Forms.Label = New System.Windows.Forms.Label
         Dim lblAfterValue As System.Windows.Forms.Label = New System.Windows.Forms.Label
-        Dim lblConverttype As System.Windows.Forms.Label = New System.Windows.Forms.Label
+        Dim lblConvertType As System.Windows.Forms.Label = New System.Windows.Forms.Label
         Me.gpbTaniTrans.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -40,7 +40,7 @@ Partial Class FrmCalculator
         '
         lblBeforeValue.AutoSize = True
         lblBeforeValue.Location = New System.Drawing.Point(24, 48)
-        lblBeforeValue.Name = "Label1"
+        lblBeforeValue.Name = "lblBeforeValue"
         lblBeforeValue.Size = New System.Drawing.Size(77, 12)
         lblBeforeValue.TabIndex = 2
         lblBeforeValue.Text = "変換前の値："
@@ -49,19 +49,19 @@ Partial Class FrmCalculator
         '
         lblAfterValue.AutoSize = True
         lblAfterValue.Location = New System.Drawing.Point(24, 72)
-        lblAfterValue.Name = "Label2"
+        lblAfterValue.Name = "lblAfterValue"
         lblAfterValue.Size = New System.Drawing.Size(77, 12)
         lblAfterValue.TabIndex = 4
         lblAfterValue.Text = "変換後の値："
         '
-        'lblConverttype
+        'lblConvertType
         '
-        lblConverttype.AutoSize = True
-        lblConverttype.Location = New System.Drawing.Point(24, 24)
-        lblConverttype.Name = "Label3"
-        lblConverttype.Size = New System.Drawing.Size(77, 12)
-        lblConverttype.TabIndex = 2
-        lblConverttype.Text = "変換タイプ："
+        lblConvertType.AutoSize = True
+        lblConvertType.Location = New System.Drawing.Point(24, 24)
+        lblConvertType.Name = "lblConvertType"
+        lblConvertType.Size = New System.Drawing.Size(77, 12)
+        lblConvertType.TabIndex = 2
+        lblConvertType.Text = "変換タイプ："
         '
         'gpbTaniTrans
         '
@@ -72,7 +72,7 @@ Partial Class FrmCalculator
         Me.gpbTaniTrans.Controls.Add(Me.txtAfterValue)
         Me.gpbTaniTrans.Controls.Add(lblAfterValue)
         Me.gpbTaniTrans.Controls.Add(Me.txtBeforeValue)
-        Me.gpbTaniTrans.Controls.Add(lblConverttype)
+        Me.gpbTaniTrans.Controls.Add(lblConvertType)
         Me.gpbTaniTrans.Controls.Add(lblBeforeValue)
         Me.gpbTaniTrans.Controls.Add(Me.cmbConvertType)
         Me.gpbTaniTrans.Location = New System.Drawing.Point(8, 8)
